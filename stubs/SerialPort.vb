@@ -25,9 +25,10 @@ Namespace Global.System.IO.Ports
         End Property
 
         Public Sub Open()
-            _stream = New FileStream(PortName, FileMode.Open, FileAccess.Read)
-            Dim reader As New Threading.Thread(AddressOf Read) With {.IsBackground = True}
-            reader.Start(_stream)
+            Dim stream As New FileStream(PortName, FileMode.Open, FileAccess.Read)
+            _stream = stream
+            Dim reader As New Threading.Thread(Sub() Read(stream)) With {.IsBackground = True}
+            reader.Start()
         End Sub
 
         Public Sub Close()
@@ -51,11 +52,11 @@ Namespace Global.System.IO.Ports
         End Function
 
         ' Runs until the device ends or the port is closed; nothing is raised after Close.
-        Private Sub Read(stream As Object)
+        Private Sub Read(stream As FileStream)
             Dim buffer(1023) As Byte
             Try
                 Do
-                    Dim count As Integer = stream.Read(buffer, 0, buffer.Length)
+                    Dim count = stream.Read(buffer, 0, buffer.Length)
                     If count = 0 OrElse stream IsNot _stream Then Return
                     SyncLock _received
                         _received.Append(Text.Encoding.ASCII.GetString(buffer, 0, count))
