@@ -4,6 +4,7 @@ Public Class FormTests
     Implements IDisposable
 
     Private Const Port As String = "/dev/ttyUSB9"
+    Private Const NonPublic = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
     Private ReadOnly _sensor As Process
     Private ReadOnly _form As Form
 
@@ -14,9 +15,8 @@ Public Class FormTests
         WaitFor(Function() IO.File.Exists(Port))
         ' As My.Application.Run does: OnCreateMainForm gives the main form, which is then shown.
         Dim app = Activator.CreateInstance(GetType(Color_Sensor_Display.Form1).Assembly.GetType("Color_Sensor_Display.My.MyApplication"), True)
-        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
-        app.GetType().GetMethod("OnCreateMainForm", flags).Invoke(app, Nothing)
-        _form = app.GetType().GetProperty("MainForm", flags).GetValue(app)
+        app.GetType().GetMethod("OnCreateMainForm", NonPublic).Invoke(app, Nothing)
+        _form = app.GetType().GetProperty("MainForm", NonPublic).GetValue(app)
         _form.Show()
     End Sub
 
@@ -113,8 +113,7 @@ Public Class FormTests
         IO.File.WriteAllText(script, "echo ""$1"" > " & opened)
         Environment.SetEnvironmentVariable("BROWSER", "sh " & script)
         Dim link = Find(Of LinkLabel)("LinkLabel1")
-        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
-            Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+        GetType(LinkLabel).GetMethod("OnLinkClicked", NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
         WaitFor(Function() IO.File.Exists(opened) AndAlso IO.File.ReadAllText(opened) <> "")
         Assert.Equal("http://www.sunrom.com/p-1049.html" & vbLf, IO.File.ReadAllText(opened))
     End Sub
