@@ -61,8 +61,14 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         If Not SerialPort1.IsOpen Then
-            SerialPort1.PortName = Ports.SelectedItem
-            SerialPort1.Open()
+            Try
+                SerialPort1.PortName = Ports.SelectedItem
+                SerialPort1.Open()
+            Catch ex As Exception
+                ' Show any errors that ports throws, and stay disconnected
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
             IsConnected = True
             Status.Text = "Connected"
             Status.BackColor = Color.LightGreen
@@ -85,14 +91,13 @@ Public Class Form1
             ' full frame is present.
             indata = indata & newdata  'append to global variable 'indata' 
 
-            ' If "R=" is absent, InStr returns 0 and the offsets count from the start of the
-            ' buffer.
+            ' If "R=" is absent, InStr returns 0 and the buffer is kept until a frame follows.
             Dataindicator = InStr(indata, "R=")  ' Find beginning of data stream starting with R=
 
             ' InStr is 1-based and Substring is 0-based. With indata = "R=123 G=456 B=789...",
             ' Dataindicator is 1, and the digits start at 2, 8 and 14. indata is cleared only
             ' after a parse.
-            If indata.Length > Dataindicator + 18 Then  ' Ensure that the length of complete data stream has been received
+            If Dataindicator > 0 AndAlso indata.Length > Dataindicator + 18 Then  ' Ensure that the length of complete data stream has been received
 
                 R = indata.Substring(Dataindicator + 1, 3)
                 G = indata.Substring(Dataindicator + 7, 3)
@@ -100,9 +105,9 @@ Public Class Form1
                 indata = "" 'clear data buffer so that we're ready for the next incoming data
             End If
 
-            _msg = newdata     ' save incoming bytes from port into a global variable so other thread can use it        
+            _msg = newdata     ' save incoming bytes from port; DisplayData hands them to the other thread
             _msg = _msg.Replace(vbCr, "")  'In order to display a message, we can't have a CR in it
-            DisplayData(newdata)
+            DisplayData(_msg)
         Catch ex As Exception
 
         End Try
@@ -111,14 +116,14 @@ Public Class Form1
 
     'Delegates and controllers. This starts the process of putting data to screen
     <STAThread()> Private Sub DisplayData(ByVal msg As String)
-        ' The controls may only be touched on the UI thread, so the append is marshalled there.
-        ' DoDisplay reads _msg when it runs.
-        DisplayWindow.BeginInvoke(New EventHandler(AddressOf DoDisplay))
+        ' The controls may only be touched on the UI thread, so the append is marshalled there,
+        ' with the text it is to show.
+        DisplayWindow.BeginInvoke(New Action(Of String)(AddressOf DoDisplay), msg)
     End Sub
 
     'Invoke control. This is where the data actually gets put to the screen
-    Private Sub DoDisplay(ByVal sender As Object, ByVal e As System.EventArgs)
-        DisplayWindow.AppendText(_msg)
+    Private Sub DoDisplay(ByVal msg As String)
+        DisplayWindow.AppendText(msg)
         DisplayWindow.ScrollToCaret()
     End Sub
 
@@ -127,16 +132,17 @@ Public Class Form1
         RL.Text = R
         GL.Text = G
         BL.Text = B
-        iR = CInt(R) * CInt(RM.Text)
-        iG = CInt(G) * CInt(GM.Text)
-        iB = CInt(B) * CInt(BM.Text)
-        RF.Text = iR
-        GF.Text = iG
-        BF.Text = iB
         Try
-            ' CByte throws above 255 (for example 200 × 2 = 400). The catch then leaves the swatch
-            ' at its previous color.
-            Label6.BackColor = Color.FromArgb(CByte(iR), CByte(iG), CByte(iB))
+            ' A value or multiplier that is not a number leaves the final values and the swatch as
+            ' they were.
+            iR = CInt(R) * CInt(RM.Text)
+            iG = CInt(G) * CInt(GM.Text)
+            iB = CInt(B) * CInt(BM.Text)
+            RF.Text = iR
+            GF.Text = iG
+            BF.Text = iB
+            ' Above 255 (for example 200 × 2 = 400) the swatch shows the channel at its full 255.
+            Label6.BackColor = Color.FromArgb(Math.Min(CInt(iR), 255), Math.Min(CInt(iG), 255), Math.Min(CInt(iB), 255))
         Catch ex As Exception
 
         End Try

@@ -77,13 +77,15 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub FramesShowWithoutCarriageReturnAndAreParsedOnceMoreTextFollows()
+    Public Sub FramesShowWithoutCarriageReturnAndAreParsedOnceMoreTextFollowsAndNoiseIsNot()
         Dim display = Find(Of RichTextBox)("DisplayWindow")
         Connect()
+        Send("noise on the line, no marker")
+        WaitFor(Function() display.Text = "noise on the line, no marker")
         Send("120 45 200")
-        WaitFor(Function() display.Text = "R=120 G=045 B=200" & vbLf)
-        Find(Of TextBox)("RF").Text = "tick"
-        WaitFor(Function() Find(Of TextBox)("RF").Text <> "tick")
+        WaitFor(Function() display.Text = "noise on the line, no marker" & "R=120 G=045 B=200" & vbLf)
+        Find(Of Label)("RL").Text = "tick"
+        WaitFor(Function() Find(Of Label)("RL").Text <> "tick")
         Assert.Equal("", Find(Of Label)("RL").Text)
         Send("120 45 200")
         WaitFor(Function() Find(Of Label)("RL").Text = "120")
@@ -93,7 +95,7 @@ Public Class FormTests
     End Sub
 
     <Fact>
-    Public Sub MultipliersGiveFinalValuesAndSwatchWhichKeepsItsColorAbove255()
+    Public Sub MultipliersGiveFinalValuesAndSwatchWhichIsFullAbove255AndKeptWhileAMultiplierIsEmpty()
         Find(Of TextBox)("RM").Text = "2"
         Connect()
         Send("120 45 200")
@@ -102,9 +104,32 @@ Public Class FormTests
         Assert.Equal("45", Find(Of TextBox)("GF").Text)
         Assert.Equal("200", Find(Of TextBox)("BF").Text)
         Assert.Equal(Color.FromArgb(240, 45, 200), Find(Of Label)("Label6").BackColor)
+        Find(Of TextBox)("RM").Text = ""
+        Find(Of Label)("RL").Text = "tick"
+        WaitFor(Function() Find(Of Label)("RL").Text <> "tick")
+        Assert.Equal("240", Find(Of TextBox)("RF").Text)
         Find(Of TextBox)("RM").Text = "3"
         WaitFor(Function() Find(Of TextBox)("RF").Text = "360")
-        Assert.Equal(Color.FromArgb(240, 45, 200), Find(Of Label)("Label6").BackColor)
+        Assert.Equal(Color.FromArgb(255, 45, 200), Find(Of Label)("Label6").BackColor)
+    End Sub
+
+    <Fact>
+    Public Sub ConnectToAPortThatIsGoneShowsWhyAndStaysDisconnected()
+        _sensor.StandardInput.Close()
+        WaitFor(Function() Not IO.File.Exists(Port))
+        Dim shown = 0
+        ' The message box runs a loop of its own, in which this timer closes it.
+        Using closer As New Timer With {.Interval = 50, .Enabled = True}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot _form).ToList()
+                                            shown += 1
+                                            box.Close()
+                                        Next
+                                    End Sub
+            Connect()
+        End Using
+        Assert.NotEqual(0, shown)
+        AssertStatus(False)
     End Sub
 
     <Fact>
