@@ -41,6 +41,12 @@ Public Class FormTests
         Loop
     End Sub
 
+    ' Timer1 sets RL first on every tick, whatever follows.
+    Private Sub WaitForTick()
+        Find(Of Label)("RL").Text = "tick"
+        WaitFor(Function() Find(Of Label)("RL").Text <> "tick")
+    End Sub
+
     Private Sub Connect()
         Find(Of ComboBox)("Ports").SelectedItem = Port
         Find(Of Button)("Button1").PerformClick()
@@ -78,14 +84,13 @@ Public Class FormTests
 
     <Fact>
     Public Sub FramesShowWithoutCarriageReturnAndAreParsedOnceMoreTextFollowsAndNoiseIsNot()
-        Dim display = Find(Of RichTextBox)("DisplayWindow")
+        Dim display = Find(Of RichTextBox)("DisplayWindow"), noise = "noise on the line, no marker"
         Connect()
-        Send("noise on the line, no marker")
-        WaitFor(Function() display.Text = "noise on the line, no marker")
+        Send(noise)
+        WaitFor(Function() display.Text = noise)
         Send("120 45 200")
-        WaitFor(Function() display.Text = "noise on the line, no marker" & "R=120 G=045 B=200" & vbLf)
-        Find(Of Label)("RL").Text = "tick"
-        WaitFor(Function() Find(Of Label)("RL").Text <> "tick")
+        WaitFor(Function() display.Text = noise & "R=120 G=045 B=200" & vbLf)
+        WaitForTick()
         Assert.Equal("", Find(Of Label)("RL").Text)
         Send("120 45 200")
         WaitFor(Function() Find(Of Label)("RL").Text = "120")
@@ -105,8 +110,7 @@ Public Class FormTests
         Assert.Equal("200", Find(Of TextBox)("BF").Text)
         Assert.Equal(Color.FromArgb(240, 45, 200), Find(Of Label)("Label6").BackColor)
         Find(Of TextBox)("RM").Text = ""
-        Find(Of Label)("RL").Text = "tick"
-        WaitFor(Function() Find(Of Label)("RL").Text <> "tick")
+        WaitForTick()
         Assert.Equal("240", Find(Of TextBox)("RF").Text)
         Find(Of TextBox)("RM").Text = "3"
         WaitFor(Function() Find(Of TextBox)("RF").Text = "360")
